@@ -1,0 +1,6 @@
+''' <summary>
+''' Has no Shown handler, so unlike Dialog12 this notice stays silent.
+''' </summary>
+Public Class Dialog13
+
+End Class

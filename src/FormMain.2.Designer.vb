@@ -1,0 +1,54 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TempTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FiveStringBassNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixStringBassNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SevenStringBassNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EightStringBassNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TwelveStringBassNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SevenStringGuitarNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EightStringGuitarNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TwelveStringGuitarNotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StaffLengthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LineTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EndOfLineTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SetLengthToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlankLineTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MusicKeyTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StopShowingTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CustomTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomTextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomTextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomTextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSharpFlat1 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSharpFlat2 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSharpFlat3 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSharpFlat4 As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSharpFlat5 As System.Windows.Forms.TextBox
+    Friend WithEvents RepeatStartTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RepeatEndTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DoubleDashTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RepeatStartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddRepeatStartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveRepeatStartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RepeatEndToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddRepeatEndToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveRepeatEndToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DividerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddDividerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveDividerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MeasureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMeasureToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMeasureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddLinesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveLineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddStaffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabTextBoxSave As System.Windows.Forms.TextBox
+    Friend WithEvents TopOfSheetLinesTxBx As System.Windows.Forms.TextBox
+    Friend WithEvents LinesBetweenStaffsTxBx As System.Windows.Forms.TextBox
+    Friend WithEvents CustomSpacingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
