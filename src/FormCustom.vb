@@ -3,6 +3,11 @@
 ''' use Consolas so one mark lines up with one letter column.
 ''' </summary>
 Public Class FormCustom
+    ' The VB6 key codes that the KeyDown filters compare with; each equals its Keys code.
+    Private Const vbKeyBack As Integer = 8
+    Private Const vbKeyDelete As Integer = 46
+    Private Const vbKeyLeft As Integer = 37
+    Private Const vbKeyRight As Integer = 39
     ''' <summary>
     ''' Empties only the marks row of the checked tuning; with no radio button checked nothing
     ''' changes.
