@@ -16,7 +16,8 @@ Partial Public Class FormMain
         ' PSize is the saved FormWindowState as a number; the default "0" is Normal.
         Me.WindowState = CShort(PSize)
         ' Only X and Y are applied; the zero width and height are ignored, keeping the designed
-        ' size.
+        ' size. Manual keeps Mono from centring the form again after Load.
+        Me.StartPosition = FormStartPosition.Manual
         Me.SetBounds(PX, PY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
         VerTextBox.Text = Version
         ' Fret-key flags must be read before the instrument switch below, which uses them to set

@@ -414,6 +414,9 @@ Catch3:
         For StartI = 1 To Cnt
             FirstLine = ""
             Touch1 = TabTextBox.SelectionStart
+            ' Under Mono a selection that is moved and then given the same length again comes
+            ' back empty, so each line is selected afresh.
+            TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             FirstLine = TabTextBox.SelectedText
             BarI = 0
@@ -423,6 +426,7 @@ Catch3:
             ' With TabWidth 40 and the caret at column 10, BarI is 35 and the start is Touch1 -
             ' 10.
             TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
+            TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             LinePosition = TabTextBox.SelectionStart
             FirstLine = TabTextBox.SelectedText
@@ -451,6 +455,7 @@ Catch3:
             For StartI = 1 To Cnt
                 CounterI = 1
                 Touch1 = TabTextBox.SelectionStart
+                TabTextBox.DeselectAll()
                 TabTextBox.SelectionLength = TabWidth + 6
                 Fulline = TabTextBox.SelectedText
                 TabTextBox.SelectionStart = Touch1
@@ -459,6 +464,7 @@ Catch3:
                 TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
                 LinePosition = TabTextBox.SelectionStart
                 CursorPosition = TabWidth + 5 - BarI
+                TabTextBox.DeselectAll()
                 TabTextBox.SelectionLength = TabWidth + 6
                 LineImage = TabTextBox.SelectedText
                 TabTextBox.DeselectAll()
@@ -577,11 +583,13 @@ Catch1:
         For sq1 = 1 To Cnt
             FullLine = ""
             Touch1 = TabTextBox.SelectionStart
+            TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             FullLine = TabTextBox.SelectedText
             BarI = 0
             BarI = InStr(FullLine, vbCr)
             TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
+            TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             LinePosition = TabTextBox.SelectionStart
             FullLine = TabTextBox.SelectedText
@@ -634,6 +642,7 @@ Catch1:
                 ' afterwards the clipboard holds the last pasted line.
                 Clipboard.SetText(LineImage)
                 TabTextBox.SelectionStart = VertPos
+                TabTextBox.DeselectAll()
                 TabTextBox.SelectionLength = TabWidth + 6
                 TabTextBox.Paste()
                 TabTextBox.DeselectAll()
