@@ -582,12 +582,15 @@ ERR_HANDLER:
                 If SlideTest = False Then
                     If NoteDone <= numoffret Then
                         fretnumber = NoteDone
-                        ' PlayingNotes holds one letter per string, top string first. The sample
+                        ' GetOpenNote gives the sample label of the string the note is on. The sample
                         ' path is MyDocuments\TW\Audio\<strings> String
-                        ' <InstType>\<letter><fret>.wav, for example ...\4 String B\E5.wav.
+                        ' <InstType>\<label><fret>.wav, for example ...\4 String B\E5.wav.
                         ' WaitToComplete makes each note last as long as its sample.
-                        stringopennote = Mid(PlayingNotes, StringNumber, 1)
+                        GetOpenNote()
                         My.Computer.Audio.Play(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\TW\Audio\" & numofstrings & " String " & InstType & "\" & stringopennote & fretnumber & ".wav", AudioPlayMode.WaitToComplete)
+                    Else
+                        ' No note plays in this column, so it rests.
+                        PlayRest()
                     End If
                 Else
                     ' A slide marking replaces the first column's sound with the fixed slide
@@ -699,7 +702,6 @@ ERR_HANDLER:
         TwelveToolStripMenuItem2.Checked = False
         CustomToolStripMenuItem.Checked = False
 
-        ' Play takes each string's sample letter from PlayingNotes by string number.
         PlayingNotes = FourStringBassNotesTextBox.Text
 
         TabTextBox.Visible = True

@@ -157,16 +157,20 @@ Friend NotInheritable Class Ui
     ''' the message loop turns them into the typed characters.
     ''' </summary>
     Public Sub Type(ByVal target As Control, ByVal ParamArray keys As Keys())
-        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
-        Dim msg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        Dim post As MethodInfo = xplat.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
         target.Focus()
         For Each key As Keys In keys
-            For Each m As Integer In {&H100, &H101}
-                post.Invoke(Nothing, {target.Handle, [Enum].ToObject(msg, m), New IntPtr(CInt(key)), New IntPtr(1)})
-            Next
+            Post(target, &H100, CInt(key), 1)
+            Post(target, &H101, CInt(key), 1)
             Pump()
         Next
+    End Sub
+
+    ''' <summary>Puts a window message in the control's queue, where Mono's message loop takes it.</summary>
+    Public Shared Sub Post(ByVal target As Control, ByVal message As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
+        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim msg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim postMessage As MethodInfo = xplat.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        postMessage.Invoke(Nothing, {target.Handle, [Enum].ToObject(msg, message), New IntPtr(wParam), New IntPtr(lParam)})
     End Sub
 
     ''' <summary>Puts the caret at a line and column of the tab.</summary>
