@@ -181,9 +181,7 @@ Public Class JobTests
     Public Sub Job07_AddStaff_AppendsAStaffAndTheBlankLinesAfterIt()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Click(ui.Menu("Edit", "Add Staff"))
                 Dim oneStaff As String() = "GDAE".Select(Function(l) Staff(l, 80)).Concat(Repeat(Blank(80), 4)).ToArray()
                 Assert.Equal(Tab(Repeat(Blank(80), 5), oneStaff, oneStaff), ui.Lines())
@@ -195,9 +193,7 @@ Public Class JobTests
     Public Sub Job08_WriteNotes_OverwritesInPlaceAndKeepsTheBars()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 Dim count As Integer = ui.Lines().Length
                 ui.Caret(6, 5)
                 ui.Type(Keys.D1, Keys.D2, Keys.D7)
@@ -223,9 +219,7 @@ Public Class JobTests
     Public Sub Job09_Dividers_AddAndRemoveABarAcrossEveryString()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Caret(5, 20)
                 ui.Click(ui.Menu("Edit", "Divider", "Add"))
                 Assert.Equal("GDAE".Select(Function(l) Staff(l, 80).Remove(20, 1).Insert(20, "|")).ToArray(), ui.Lines().Skip(5).Take(4).ToArray())
@@ -242,9 +236,7 @@ Public Class JobTests
     Public Sub Job10_RepeatStart_AddsAndRemovesTheSignOnEveryString()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Caret(5, 10)
                 ui.Click(ui.Menu("Edit", "Repeat Start", "Add"))
                 Assert.Equal(Repeat("-|:-", 4), ui.Lines().Skip(5).Take(4).Select(Function(l) l.Substring(9, 4)).ToArray())
@@ -257,9 +249,7 @@ Public Class JobTests
     Public Sub Job11_RepeatEnd_AddsAndRemovesTheSignOnEveryString()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Caret(5, 30)
                 ui.Click(ui.Menu("Edit", "Repeat End", "Add"))
                 Assert.Equal(Repeat("-:|-", 4), ui.Lines().Skip(5).Take(4).Select(Function(l) l.Substring(29, 4)).ToArray())
@@ -272,9 +262,7 @@ Public Class JobTests
     Public Sub Job12_Measures_CopyTheBarUnderTheCaretAndPasteItElsewhere()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Caret(5, 20)
                 ui.Click(ui.Menu("Edit", "Divider", "Add"))
                 ui.Caret(5, 5)
@@ -297,9 +285,7 @@ Public Class JobTests
     Public Sub Job13_Lines_AddBlankLinesAboveTheCaretAndRemoveOne()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 Dim count As Integer = ui.Lines().Length
                 ui.Expect(Of Dialog4)(
                     Sub(d)
@@ -321,9 +307,7 @@ Public Class JobTests
     Public Sub Job14_Save_WritesTheTabWithItsHeaderLine()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Guitar", "Six"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Guitar", "Six")
                 ui.Caret(5, 4)
                 ui.Type(Keys.D7)
                 Dim tabText As String = ui.Main.TabTextBox.Text
@@ -383,9 +367,7 @@ Public Class JobTests
                 Dim passwd As String = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":"))
                 Dim folder As String = Path.Combine(passwd.Split(":"c)(5), "PDF")
                 Dim before As Date = Date.Now
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Click(ui.Menu("Edit", "Add Staff"))
                 ui.Caret(6, 7)
                 ui.Type(Keys.D4, Keys.D2)
@@ -444,9 +426,7 @@ Public Class JobTests
     Public Sub Job21_Exit_WithUnsavedChangesAsksAndYesSaves()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 Dim file As String = Home("atexit.twf")
                 ui.Press("Yes")
                 ui.ChooseFile(file, "Save")

@@ -181,9 +181,7 @@ Public Class RuleTests
     Public Sub DividersRepeatsAndMeasures_ChangeEveryStringOrNone()
         Ui.Run(
             Sub(ui)
-                ui.SetWidth(80)
-                ui.Click(ui.Menu("Strings", "Bass", "Four"))
-                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.StartStaff("Bass", "Four")
                 ui.Caret(7, 10)
                 ui.Type(Keys.D5)
                 Dim before As String = ui.Main.TabTextBox.Text

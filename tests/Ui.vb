@@ -118,6 +118,13 @@ Friend NotInheritable Class Ui
         Click(Menu("Set Width"))
     End Sub
 
+    ''' <summary>Starts a tab of width 80 for the instrument at this path of the Strings menu, with one staff.</summary>
+    Public Sub StartStaff(ByVal ParamArray instrument As String())
+        SetWidth(80)
+        Click(Menu({"Strings"}.Concat(instrument).ToArray()))
+        Click(Menu("Edit", "Add Staff"))
+    End Sub
+
     ''' <summary>Queues the answer to Mono's open or save dialog: the path, then Open or Save.</summary>
     Public Sub ChooseFile(ByVal path As String, ByVal button As String)
         Press(button, Sub(f) Find(Of ComboBox)(f, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path)
