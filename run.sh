@@ -21,8 +21,10 @@ if [ -z "${DISPLAY:-}" ]; then
     sleep 2
 fi
 
-lpstat -r >/dev/null 2>&1 || cupsd
-for _ in $(seq 30); do lpstat -r >/dev/null 2>&1 && break; sleep 1; done
+# lpstat -r exits 0 whether or not the scheduler runs, so its answer is read.
+cups_running() { LC_ALL=C lpstat -r 2>/dev/null | grep -qx 'scheduler is running'; }
+cups_running || cupsd
+for _ in $(seq 30); do cups_running && break; sleep 1; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF
 
