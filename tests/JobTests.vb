@@ -15,6 +15,11 @@ Public Class JobTests
         Return label.PadRight(2) & "|" & New String("-"c, width) & "|"
     End Function
 
+    ''' <summary>The empty staff lines of width 80 for these string letters, top string first.</summary>
+    Friend Shared Function StaffLines(ByVal letters As String) As String()
+        Return letters.Select(Function(l) Staff(l, 80)).ToArray()
+    End Function
+
     Friend Shared Function Repeat(ByVal line As String, ByVal count As Integer) As String()
         Return Enumerable.Repeat(line, count).ToArray()
     End Function
@@ -60,8 +65,7 @@ Public Class JobTests
                 Assert.True(ui.Menu("Strings", "Guitar", "Seven").Checked)
                 ui.SetWidth(80)
                 ui.Click(ui.Menu("Edit", "Add Staff"))
-                Dim labels As String() = {"e", "B", "G", "D", "A", "E", "B"}
-                Assert.Equal(Tab(Repeat(Blank(80), 3), labels.Select(Function(l) Staff(l, 80)).ToArray(), Repeat(Blank(80), 2)), ui.Lines())
+                Assert.Equal(Tab(Repeat(Blank(80), 3), StaffLines("eBGDAEB"), Repeat(Blank(80), 2)), ui.Lines())
                 ui.Press("No")
                 ui.AnswerWidth("80")
                 ui.Click(ui.Menu("File", "New"))
@@ -123,7 +127,7 @@ Public Class JobTests
                     Dim checkedItems = {"Bass", "Guitar"}.SelectMany(Function(g) ui.Menu("Strings", g).DropDownItems.Cast(Of ToolStripMenuItem)()).Where(Function(i) i.Checked)
                     Assert.Equal({item}, checkedItems.ToArray())
                     ui.Click(ui.Menu("Edit", "Add Staff"))
-                    Assert.Equal(instrument.Item3.Select(Function(l) Staff(l, 80)).ToArray(), ui.Lines().Skip(5).Take(instrument.Item3.Length).ToArray())
+                    Assert.Equal(StaffLines(instrument.Item3), ui.Lines().Skip(5).Take(instrument.Item3.Length).ToArray())
                     ui.Press("No")
                     ui.AnswerWidth("80")
                     ui.Click(ui.Menu("File", "New"))
@@ -173,7 +177,7 @@ Public Class JobTests
                 Assert.Equal("5 4", shown)
                 Assert.Equal(Tab(Repeat(Blank(80), 2)), ui.Lines())
                 ui.Click(ui.Menu("Edit", "Add Staff"))
-                Assert.Equal(Tab(Repeat(Blank(80), 2), "eBGDAE".Select(Function(l) Staff(l, 80)).ToArray(), Repeat(Blank(80), 3)), ui.Lines())
+                Assert.Equal(Tab(Repeat(Blank(80), 2), StaffLines("eBGDAE"), Repeat(Blank(80), 3)), ui.Lines())
             End Sub)
     End Sub
 
@@ -183,7 +187,7 @@ Public Class JobTests
             Sub(ui)
                 ui.StartStaff("Bass", "Four")
                 ui.Click(ui.Menu("Edit", "Add Staff"))
-                Dim oneStaff As String() = "GDAE".Select(Function(l) Staff(l, 80)).Concat(Repeat(Blank(80), 4)).ToArray()
+                Dim oneStaff As String() = StaffLines("GDAE").Concat(Repeat(Blank(80), 4)).ToArray()
                 Assert.Equal(Tab(Repeat(Blank(80), 5), oneStaff, oneStaff), ui.Lines())
                 Assert.False(ui.Menu("Strings", "Custom Spacing").Enabled)
             End Sub)
@@ -224,7 +228,7 @@ Public Class JobTests
                 ui.Click(ui.Menu("Edit", "Divider", "Add"))
                 Assert.Equal("GDAE".Select(Function(l) Staff(l, 80).Remove(20, 1).Insert(20, "|")).ToArray(), ui.Lines().Skip(5).Take(4).ToArray())
                 ui.Click(ui.Menu("Edit", "Divider", "Remove"))
-                Assert.Equal("GDAE".Select(Function(l) Staff(l, 80)).ToArray(), ui.Lines().Skip(5).Take(4).ToArray())
+                Assert.Equal(StaffLines("GDAE"), ui.Lines().Skip(5).Take(4).ToArray())
                 ui.Expect(Of Dialog12)()
                 ui.Caret(5, 83)
                 ui.Click(ui.Menu("Edit", "Divider", "Remove"))
@@ -241,7 +245,7 @@ Public Class JobTests
                 ui.Click(ui.Menu("Edit", "Repeat Start", "Add"))
                 Assert.Equal(Repeat("-|:-", 4), ui.Lines().Skip(5).Take(4).Select(Function(l) l.Substring(9, 4)).ToArray())
                 ui.Click(ui.Menu("Edit", "Repeat Start", "Remove"))
-                Assert.Equal("GDAE".Select(Function(l) Staff(l, 80)).ToArray(), ui.Lines().Skip(5).Take(4).ToArray())
+                Assert.Equal(StaffLines("GDAE"), ui.Lines().Skip(5).Take(4).ToArray())
             End Sub)
     End Sub
 
@@ -254,7 +258,7 @@ Public Class JobTests
                 ui.Click(ui.Menu("Edit", "Repeat End", "Add"))
                 Assert.Equal(Repeat("-:|-", 4), ui.Lines().Skip(5).Take(4).Select(Function(l) l.Substring(29, 4)).ToArray())
                 ui.Click(ui.Menu("Edit", "Repeat End", "Remove"))
-                Assert.Equal("GDAE".Select(Function(l) Staff(l, 80)).ToArray(), ui.Lines().Skip(5).Take(4).ToArray())
+                Assert.Equal(StaffLines("GDAE"), ui.Lines().Skip(5).Take(4).ToArray())
             End Sub)
     End Sub
 
@@ -295,7 +299,7 @@ Public Class JobTests
                 ui.Caret(2, 10)
                 ui.Click(ui.Menu("Edit", "Lines", "Add Lines"))
                 Assert.Equal(count + 2, ui.Lines().Length)
-                Assert.Equal("GDAE".Select(Function(l) Staff(l, 80)).ToArray(), ui.Lines().Skip(7).Take(4).ToArray())
+                Assert.Equal(StaffLines("GDAE"), ui.Lines().Skip(7).Take(4).ToArray())
                 ui.Caret(2, 10)
                 ui.Click(ui.Menu("Edit", "Lines", "Remove Line"))
                 Assert.Equal(count + 1, ui.Lines().Length)

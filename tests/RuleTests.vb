@@ -13,10 +13,6 @@ Public Class RuleTests
         Return file
     End Function
 
-    Private Shared Function StaffLines(ByVal letters As String) As String()
-        Return letters.Select(Function(l) JobTests.Staff(l, 80)).ToArray()
-    End Function
-
     <Fact>
     Public Sub Width_OutsideSeventyOneToTwoFifty_IsRefused()
         Ui.Run(
@@ -116,7 +112,7 @@ Public Class RuleTests
                 ui.ChooseFile(SavedTab("nocounts.twf", "6G 520"), "Open")
                 ui.Click(ui.Menu("File", "Open"))
                 ui.Click(ui.Menu("Edit", "Add Staff"))
-                Assert.Equal(JobTests.Tab({JobTests.Blank(80)}, StaffLines("eBGDAE"), JobTests.Repeat(JobTests.Blank(80), 4)), ui.Lines())
+                Assert.Equal(JobTests.Tab({JobTests.Blank(80)}, JobTests.StaffLines("eBGDAE"), JobTests.Repeat(JobTests.Blank(80), 4)), ui.Lines())
             End Sub)
     End Sub
 
@@ -124,7 +120,7 @@ Public Class RuleTests
     Public Sub Open_UnknownCodeIsReadOnly_AndItsEditsAreRefused()
         Ui.Run(
             Sub(ui)
-                Dim file As String = SavedTab("unknown.twf", "QQ 520 4 3:", StaffLines("GDAE"))
+                Dim file As String = SavedTab("unknown.twf", "QQ 520 4 3:", JobTests.StaffLines("GDAE"))
                 ui.ChooseFile(file, "Open")
                 ui.Press("Cancel")
                 ui.Click(ui.Menu("File", "Open"))
@@ -163,14 +159,14 @@ Public Class RuleTests
     Public Sub Open_NewerVersionWarns_OlderVersionMarksTheTabChanged()
         Ui.Run(
             Sub(ui)
-                ui.ChooseFile(SavedTab("newer.twf", "4B 999 4 3:", StaffLines("GDAE")), "Open")
+                ui.ChooseFile(SavedTab("newer.twf", "4B 999 4 3:", JobTests.StaffLines("GDAE")), "Open")
                 ui.Expect(Of Dialog11)()
                 ui.Click(ui.Menu("File", "Open"))
                 Assert.Equal("0", ui.Main.ChangeLbl.Text)
 
-                ui.ChooseFile(SavedTab("older.twf", "4B 410 4 3:", StaffLines("GDAE")), "Open")
+                ui.ChooseFile(SavedTab("older.twf", "4B 410 4 3:", JobTests.StaffLines("GDAE")), "Open")
                 ui.Click(ui.Menu("File", "Open"))
-                Assert.Equal({JobTests.Blank(80)}.Concat(StaffLines("GDAE")).ToArray(), ui.Lines().Take(5).ToArray())
+                Assert.Equal({JobTests.Blank(80)}.Concat(JobTests.StaffLines("GDAE")).ToArray(), ui.Lines().Take(5).ToArray())
                 ui.Expect(Of Dialog2)(Sub(d) d.Dialog2ButtonNo.PerformClick())
                 ui.AnswerWidth("80")
                 ui.Click(ui.Menu("File", "New"))
