@@ -44,16 +44,20 @@ Public Class PlayTests
         ' Mono closes a sound's device only when its player is finalized, and the device passes on
         ' the end of the sound only then. The program's player keeps the last sound until it plays
         ' another, so it is handed an empty one.
+        ' On a loaded machine a player may still be finalized seconds later, so the file is read
+        ' once three collections in a row have left it as it was.
         Tab_Writer_5.My.MyProject.Computer.Audio.Play(Wav(0, 0), AudioPlayMode.WaitToComplete)
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         Dim length As Long = -1
-        Do
+        Dim unchanged As Integer = 0
+        Do While unchanged < 3
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
             Threading.Thread.Sleep(1000)
-            If Not IO.File.Exists(file) Then Return New Dictionary(Of String, Integer)
-            If New FileInfo(file).Length = length Then Exit Do
-            length = New FileInfo(file).Length
+            Dim grown As Long = If(IO.File.Exists(file), New FileInfo(file).Length, 0)
+            unchanged = If(grown = length, unchanged + 1, 0)
+            length = grown
         Loop
+        If length = 0 Then Return New Dictionary(Of String, Integer)
         Return IO.File.ReadAllBytes(file).GroupBy(Function(b) b).ToDictionary(
             Function(g) If(Samples(g.Key).Item1 = "silence1", "r", Samples(g.Key).Item1),
             Function(g) g.Count() \ Samples(g.Key).Item2)
