@@ -240,13 +240,12 @@ Escape:
                                 ShowButtons = False
                             End If
                         Else
-                            ' The eight- and twelve-string bass branches do not set Note, so it
-                            ' keeps its earlier value.
                             If EightBass = True Then
                                 EightToolStripMenuItem1.Checked = True
                                 StringsLbl.Text = "8B"
                                 StringNumTextBox.Text = "8B"
                                 InstType = "B"
+                                Note = "G"
                                 If eightB = True Then
                                     numoffret = eightBfrets : ShowButtons = True
                                 Else
@@ -258,6 +257,7 @@ Escape:
                                     StringsLbl.Text = "XB"
                                     StringNumTextBox.Text = "XB"
                                     InstType = "B"
+                                    Note = "G"
                                     If twelveB = True Then
                                         numoffret = twelveBfrets : ShowButtons = True
                                     Else

@@ -183,6 +183,7 @@ Partial Public Class FormMain
                                     StringsLbl.Text = "8B"
                                     StringNumTextBox.Text = "8B"
                                     InstType = "B"
+                                    Note = "G"
                                     If eightB = True Then
                                         numoffret = eightBfrets
                                         ShowButtons = True
@@ -195,6 +196,7 @@ Partial Public Class FormMain
                                         StringsLbl.Text = "XB"
                                         StringNumTextBox.Text = "XB"
                                         InstType = "B"
+                                        Note = "G"
                                         If twelveB = True Then
                                             numoffret = twelveBfrets
                                             ShowButtons = True
@@ -673,6 +675,7 @@ NotNew:
                                         StringsLbl.Text = "8B"
                                         StringNumTextBox.Text = "8B"
                                         InstType = "B"
+                                        Note = "G"
                                         If eightB = True Then
                                             numoffret = eightBfrets
                                             ShowButtons = True
@@ -685,6 +688,7 @@ NotNew:
                                             StringsLbl.Text = "XB"
                                             StringNumTextBox.Text = "XB"
                                             InstType = "B"
+                                            Note = "G"
                                             If twelveB = True Then
                                                 numoffret = twelveBfrets
                                                 ShowButtons = True

@@ -204,6 +204,7 @@ ErrorHandler:
         StringsLbl.Text = "8B"
         StringNumTextBox.Text = "8B"
         InstType = "B"
+        Note = "G"
         If eightB = True Then
             numoffret = eightBfrets
             ShowButtons = True
@@ -239,6 +240,7 @@ ErrorHandler:
         StringsLbl.Text = "XB"
         StringNumTextBox.Text = "XB"
         InstType = "B"
+        Note = "G"
         If twelveB = True Then
             numoffret = twelveBfrets
             ShowButtons = True

@@ -120,6 +120,27 @@ Public Class PlayTests
     End Sub
 
     <Fact>
+    Public Sub Play_EightStringBassPickedAfterAGuitar_FindsItsStaff()
+        Ui.Run(
+            Sub(ui)
+                Dim folder As String = Prepare("8 String B")
+                Sample(folder, "G3", 60, 2)
+                ui.SetWidth(80)
+                ui.Main.eightB = True
+                ui.Main.eightBfrets = "24"
+                ui.Click(ui.Menu("Strings", "Guitar", "Six"))
+                ui.Click(ui.Menu("Strings", "Bass", "Eight"))
+                ui.Click(ui.Menu("Edit", "Add Staff"))
+                ui.Caret(5, 5)
+                ui.Type(Keys.D3)
+                ui.Main.btnAltPlay.PerformClick()
+                ui.Check()
+                Dim expected As New Dictionary(Of String, Integer) From {{"r", 80}, {"G3", 1}}
+                Assert.Equal(expected, Played("8 String B"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job22_Stop_EndsPlaybackAndEnablesPlayAndTheMenus()
         Ui.Run(
             Sub(ui)
