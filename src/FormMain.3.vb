@@ -69,14 +69,15 @@ Partial Public Class FormMain
         EightToolStripMenuItem1.Enabled = False
         TwelveToolStripMenuItem2.Enabled = False
         StringsLbl.Text = GetSetting("Tab Writer", "Defaults", "StringNumber", "6G")
+        ' Mono gives back "" for a setting of only spaces, so each marks row is padded to its tuning.
         CustomTextBox1.Text = GetSetting("Tab Writer", "Defaults", "Custom1", "")
-        CustomSharpFlat1.Text = GetSetting("Tab Writer", "Defaults", "Custom1SharpFlat", "")
+        CustomSharpFlat1.Text = LSet(GetSetting("Tab Writer", "Defaults", "Custom1SharpFlat", ""), Len(CustomTextBox1.Text))
         CustomTextBox2.Text = GetSetting("Tab Writer", "Defaults", "Custom2", "")
-        CustomSharpFlat2.Text = GetSetting("Tab Writer", "Defaults", "Custom2SharpFlat", "")
+        CustomSharpFlat2.Text = LSet(GetSetting("Tab Writer", "Defaults", "Custom2SharpFlat", ""), Len(CustomTextBox2.Text))
         CustomTextBox3.Text = GetSetting("Tab Writer", "Defaults", "Custom3", "")
-        CustomSharpFlat3.Text = GetSetting("Tab Writer", "Defaults", "Custom3SharpFlat", "")
+        CustomSharpFlat3.Text = LSet(GetSetting("Tab Writer", "Defaults", "Custom3SharpFlat", ""), Len(CustomTextBox3.Text))
         CustomTextBox4.Text = GetSetting("Tab Writer", "Defaults", "Custom4", "")
-        CustomSharpFlat4.Text = GetSetting("Tab Writer", "Defaults", "Custom4SharpFlat", "")
+        CustomSharpFlat4.Text = LSet(GetSetting("Tab Writer", "Defaults", "Custom4SharpFlat", ""), Len(CustomTextBox4.Text))
         Button1 = GetSetting("Tab Writer", "Defaults", "Button1", "0")
         Button2 = GetSetting("Tab Writer", "Defaults", "Button2", "0")
         Button3 = GetSetting("Tab Writer", "Defaults", "Button3", "0")

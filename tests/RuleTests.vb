@@ -258,4 +258,26 @@ Public Class RuleTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CustomTuningWithoutMarks_KeepsItsColumnsAfterARestart()
+        Ui.Run(
+            Sub(ui)
+                ui.SetWidth(80)
+                ui.Expect(Of FormCustom)(
+                    Sub(f)
+                        f.TextBox3.Text = "GDAE"
+                        f.CustomRadioButton3.Checked = True
+                        f.CustomButtonOk.PerformClick()
+                    End Sub)
+                ui.Click(ui.Menu("Strings", "Custom Strings"))
+                ui.Main.Close()
+                ui.Check()
+
+                ui.Main = ui.Open()
+                ui.SetWidth(80)
+                ui.Click(ui.Menu("Edit", "Add Staff"))
+                Assert.Equal(JobTests.StaffLines("GDAE"), ui.Lines().Skip(5).Take(4).ToArray())
+            End Sub)
+    End Sub
+
 End Class
