@@ -287,7 +287,6 @@ Partial Public Class FormMain
                     numoffret = twelveGfrets
                 End If
         End Select
-        ShowButtons = False
         ' "0" marks the tab as having no unsaved changes.
         ChangeLbl.Text = "0"
         saveFileName = ""
