@@ -176,7 +176,6 @@ xErr:
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
         On Error GoTo xErr
         Dim S As String
-        Dim I As Integer = 0
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
@@ -184,11 +183,9 @@ xErr:
         ' case letters share a code and both pass.
         S = CStr(e.KeyCode)
 
-        ' Codes 65 to 71 are the A to G keys; the test looks for each number inside the text of S
-        ' rather than comparing the whole value.
+        ' Codes 65 to 71 are the A to G keys; S must equal one of them.
         For C = Asc("A") To Asc("G") ' check A to G
-            I = InStr(S, CStr(C))
-            If I <> 0 Then Ok = True
+            If S = CStr(C) Then Ok = True
         Next
 
 
@@ -207,15 +204,13 @@ xErr:
     Private Sub TextBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox2.KeyDown
         On Error GoTo xErr
         Dim S As String
-        Dim I As Integer = 0
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
         S = CStr(e.KeyCode)
 
         For C = Asc("A") To Asc("G") ' check A to G
-            I = InStr(S, CStr(C))
-            If I <> 0 Then Ok = True
+            If S = CStr(C) Then Ok = True
         Next
 
 
@@ -231,15 +226,13 @@ xErr:
     Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyDown
         On Error GoTo xErr
         Dim S As String
-        Dim I As Integer = 0
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
         S = CStr(e.KeyCode)
 
         For C = Asc("A") To Asc("G") ' check A to G
-            I = InStr(S, CStr(C))
-            If I <> 0 Then Ok = True
+            If S = CStr(C) Then Ok = True
         Next
 
 
@@ -255,15 +248,13 @@ xErr:
     Private Sub TextBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox4.KeyDown
         On Error GoTo xErr
         Dim S As String
-        Dim I As Integer = 0
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
         S = CStr(e.KeyCode)
 
         For C = Asc("A") To Asc("G") ' check A to G
-            I = InStr(S, CStr(C))
-            If I <> 0 Then Ok = True
+            If S = CStr(C) Then Ok = True
         Next
 
 
