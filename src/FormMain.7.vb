@@ -305,6 +305,7 @@ ErrorHandler:
                         Case 71
                             chrsize = 12
                             PageLength = 53
+                            MarginRL = (930 - (TabWidth * 12)) / 2
                         Case 72 To 80
                             chrsize = 11
                             PageLength = 58
