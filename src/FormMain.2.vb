@@ -567,7 +567,9 @@ errorhandler:
                 e.HasMorePages = False
                 TextChars = 0
             End If
+            FMT.Dispose()
         End With
+        printFont.Dispose()
 
         Exit Sub
 errorhandler:
