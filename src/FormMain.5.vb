@@ -591,6 +591,7 @@ NotNew:
             ' Setup are turned off.
             If Dialog7.ShowDialog = Windows.Forms.DialogResult.OK Then
                 saveFileName = ""
+                FileTitle = Mid(Microsoft.VisualBasic.Left(FileNameLbl.Text, Len(FileNameLbl.Text) - 4), InStrRev(FileNameLbl.Text, "\") + 1)
                 Text = "Tab Writer - " & FileTitle & " (Read Only)"
                 DisableBox = True
                 SaveToolStripMenuItem.Enabled = False
@@ -809,15 +810,12 @@ ItsSoNew:
             TabTextBox.DeselectAll()
             ' Removes the second header line, taken to be the same length as the first including
             ' its CRLF (TabWidth + 6), so the instrument and version codes are not left in the
-            ' editor. ChangeLbl is reset afterwards because the cut is not a user edit.
+            ' editor. ChangeLbl is reset afterwards because the removal is not a user edit.
             TabTextBox.SelectionStart = TabWidth + 6
             TabTextBox.SelectionLength = TabWidth + 6
-            TabTextBox.Cut()
+            TabTextBox.SelectedText = ""
             TabTextBox.SelectionStart = TabWidth + 6
             ChangeLbl.Text = "0"
-            ' Cut goes through the system clipboard, so clearing it removes the header text and
-            ' also anything the user had copied before.
-            Clipboard.Clear()
             ' Versions are compared as strings, which orders them correctly only while both share
             ' the same length and layout. A blank or older version shows the current one and marks
             ' the tab as changed so the next save writes it. A newer one is kept and Dialog11 is
