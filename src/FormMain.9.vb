@@ -747,9 +747,8 @@ Catch2:
         TabTextBox.DeselectAll()
 
         Exit Sub
-' Errors here end the command with no message.
 Catch4:
-
+        MsgBox("error in CustomSpacingToolStripMenuItem_Click", MsgBoxStyle.Critical)
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _
