@@ -52,7 +52,7 @@ Partial Class FormMain
     Dim EightBass As Boolean = False
     Dim TwelveBass As Boolean = False
     Dim SixGuitar As Boolean = False
-    Dim SevenGuiter As Boolean = False
+    Dim SevenGuitar As Boolean = False
     Dim EightGuitar As Boolean = False
     Dim TwelveGuitar As Boolean = False
     Dim MeasureSave(50) As String

@@ -289,7 +289,7 @@ Escape:
                     ShowButtons = False
                 End If
             Else
-                If SevenGuiter = True Then
+                If SevenGuitar = True Then
                     SevenToolStripMenuItem2.Checked = True
                     StringsLbl.Text = "7G"
                     StringNumTextBox.Text = "7G"

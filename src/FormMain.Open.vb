@@ -38,7 +38,7 @@ Partial Public Class FormMain
             EightBass = False
             TwelveBass = False
             SixGuitar = False
-            SevenGuiter = False
+            SevenGuitar = False
             EightGuitar = False
             TwelveGuitar = False
             If BassToolStripMenuItem.Checked = True Then
@@ -62,7 +62,7 @@ Partial Public Class FormMain
                 If SixToolStripMenuItem2.Checked = True Then
                     SixGuitar = True
                 ElseIf SevenToolStripMenuItem2.Checked = True Then
-                    SevenGuiter = True
+                    SevenGuitar = True
                 ElseIf EightToolStripMenuItem.Checked = True Then
                     EightGuitar = True
                 ElseIf TwelveToolStripMenuItem1.Checked = True Then
@@ -225,7 +225,7 @@ Partial Public Class FormMain
                         ShowButtons = False
                     End If
                 Else
-                    If SevenGuiter = True Then
+                    If SevenGuitar = True Then
                         SevenToolStripMenuItem2.Checked = True
                         StringsLbl.Text = "7G"
                         StringNumTextBox.Text = "7G"
@@ -718,7 +718,7 @@ NotNew:
                             ShowButtons = False
                         End If
                     Else
-                        If SevenGuiter = True Then
+                        If SevenGuitar = True Then
                             SevenToolStripMenuItem2.Checked = True
                             StringsLbl.Text = "7G"
                             StringNumTextBox.Text = "7G"
