@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Drawing.Printing
-Imports System.Runtime.InteropServices
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Drawing.Printing
-Imports System.Drawing.Text
-Imports System.Drawing.Drawing2D
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System.Drawing.Printing
-Imports System.Media
-Imports System.ComponentModel
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
