@@ -3,11 +3,6 @@
 ''' use Consolas so one mark lines up with one letter column.
 ''' </summary>
 Public Class FormCustom
-    ' The VB6 key codes that the KeyDown filters compare with; each equals its Keys code.
-    Private Const vbKeyBack As Integer = 8
-    Private Const vbKeyDelete As Integer = 46
-    Private Const vbKeyLeft As Integer = 37
-    Private Const vbKeyRight As Integer = 39
     ''' <summary>
     ''' Empties only the marks row of the checked tuning; with no radio button checked nothing
     ''' changes.
@@ -175,22 +170,17 @@ xErr:
     ''' </summary>
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
         On Error GoTo xErr
-        Dim S As String
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
-        ' S is the decimal key code, e.g. "65" for A. Shift is not checked, so lower and upper
-        ' case letters share a code and both pass.
-        S = CStr(e.KeyCode)
-
-        ' Codes 65 to 71 are the A to G keys; S must equal one of them.
+        ' Codes 65 to 71 are the A to G keys; the key code must equal one of them. Shift is not
+        ' checked, so lower and upper case letters share a code and both pass.
         For C = Asc("A") To Asc("G") ' check A to G
-            If S = CStr(C) Then Ok = True
+            If e.KeyCode = C Then Ok = True
         Next
 
 
-        ' The VB key constants equal the Keys codes, e.g. vbKeyBack is 8 and vbKeyDelete is 46.
-        If (CDbl(S) = vbKeyBack) Or (CDbl(S) = vbKeyDelete) Or (CDbl(S) = vbKeyLeft) Or (CDbl(S) = vbKeyRight) Then Ok = True
+        If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then Ok = True
         If Not Ok Then
             ' Suppressing the key press also drops the KeyPress event, so the character never
             ' reaches the box.
@@ -203,18 +193,15 @@ xErr:
     End Sub
     Private Sub TextBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox2.KeyDown
         On Error GoTo xErr
-        Dim S As String
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
-        S = CStr(e.KeyCode)
-
         For C = Asc("A") To Asc("G") ' check A to G
-            If S = CStr(C) Then Ok = True
+            If e.KeyCode = C Then Ok = True
         Next
 
 
-        If (CDbl(S) = vbKeyBack) Or (CDbl(S) = vbKeyDelete) Or (CDbl(S) = vbKeyLeft) Or (CDbl(S) = vbKeyRight) Then Ok = True
+        If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then Ok = True
         If Not Ok Then
             e.SuppressKeyPress = True
             Exit Sub
@@ -225,18 +212,15 @@ xErr:
     End Sub
     Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyDown
         On Error GoTo xErr
-        Dim S As String
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
-        S = CStr(e.KeyCode)
-
         For C = Asc("A") To Asc("G") ' check A to G
-            If S = CStr(C) Then Ok = True
+            If e.KeyCode = C Then Ok = True
         Next
 
 
-        If (CDbl(S) = vbKeyBack) Or (CDbl(S) = vbKeyDelete) Or (CDbl(S) = vbKeyLeft) Or (CDbl(S) = vbKeyRight) Then Ok = True
+        If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then Ok = True
         If Not Ok Then
             e.SuppressKeyPress = True
             Exit Sub
@@ -247,18 +231,15 @@ xErr:
     End Sub
     Private Sub TextBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox4.KeyDown
         On Error GoTo xErr
-        Dim S As String
         Dim C As Integer = 0
         Dim Ok As Boolean = False
 
-        S = CStr(e.KeyCode)
-
         For C = Asc("A") To Asc("G") ' check A to G
-            If S = CStr(C) Then Ok = True
+            If e.KeyCode = C Then Ok = True
         Next
 
 
-        If (CDbl(S) = vbKeyBack) Or (CDbl(S) = vbKeyDelete) Or (CDbl(S) = vbKeyLeft) Or (CDbl(S) = vbKeyRight) Then Ok = True
+        If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then Ok = True
         If Not Ok Then
             e.SuppressKeyPress = True
             Exit Sub
