@@ -67,8 +67,8 @@ Partial Class FormMain
     Dim EndOfTab As Boolean = False
     Dim TabStaff As Boolean = False
     Dim ReplaceImage As String = ""
-    Dim Blank_Lines_At_Top As String = CStr(0)
-    Dim Blank_Lines_Between_Staffs As String = CStr(0)
+    Dim Blank_Lines_At_Top As String = "0"
+    Dim Blank_Lines_Between_Staffs As String = "0"
     Dim WidthSet As Boolean = False
     Dim PageLength As Single = 0
     Dim Page As Single = 1

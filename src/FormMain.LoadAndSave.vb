@@ -444,7 +444,7 @@ Err_GetPos:
     ''' </summary>
     Private Sub SaveTopLeftPos()
         On Error GoTo Err_SavePos
-        If Me.WindowState = CShort(FormWindowState.Normal) Then
+        If Me.WindowState = FormWindowState.Normal Then
             SaveSetting("Tab Writer", "Defaults", "WindowState", Me.WindowState)
             SaveSetting("Tab Writer", "Defaults", "Left", Me.Left.ToString)
             SaveSetting("Tab Writer", "Defaults", "Top", Me.Top.ToString)

@@ -619,27 +619,27 @@ errorhandler:
 
         ' Each radio button is stored as "1" or "0".
         If FormCustom.CustomRadioButton1.Checked Then
-            SaveSetting("Tab Writer", "Defaults", "Button1", CStr(1))
+            SaveSetting("Tab Writer", "Defaults", "Button1", "1")
         Else
-            SaveSetting("Tab Writer", "Defaults", "Button1", CStr(0))
+            SaveSetting("Tab Writer", "Defaults", "Button1", "0")
         End If
 
         If FormCustom.CustomRadioButton2.Checked Then
-            SaveSetting("Tab Writer", "Defaults", "Button2", CStr(1))
+            SaveSetting("Tab Writer", "Defaults", "Button2", "1")
         Else
-            SaveSetting("Tab Writer", "Defaults", "Button2", CStr(0))
+            SaveSetting("Tab Writer", "Defaults", "Button2", "0")
         End If
 
         If FormCustom.CustomRadioButton3.Checked Then
-            SaveSetting("Tab Writer", "Defaults", "Button3", CStr(1))
+            SaveSetting("Tab Writer", "Defaults", "Button3", "1")
         Else
-            SaveSetting("Tab Writer", "Defaults", "Button3", CStr(0))
+            SaveSetting("Tab Writer", "Defaults", "Button3", "0")
         End If
 
         If FormCustom.CustomRadioButton4.Checked Then
-            SaveSetting("Tab Writer", "Defaults", "Button4", CStr(1))
+            SaveSetting("Tab Writer", "Defaults", "Button4", "1")
         Else
-            SaveSetting("Tab Writer", "Defaults", "Button4", CStr(0))
+            SaveSetting("Tab Writer", "Defaults", "Button4", "0")
         End If
         SaveSetting("Tab Writer", "Defaults", "ShowReadme", StopShowingTextBox.Text)
 
