@@ -42,7 +42,7 @@ errorhandler:
         TabTextBox.SelectionStart = CInt(X)
 
         T1 = 0
-        T1 = InStr(CurrentLine, Chr(13))
+        T1 = InStr(CurrentLine, vbCr)
         If T1 <> 0 Then
             ' Each line is TabWidth + 4 characters followed by CR LF, so the CR found T1
             ' characters past the caret fixes where the line starts. With TabWidth 40 and the
@@ -415,7 +415,7 @@ errorhandler:
                     TabTextBox.DeselectAll()
                     TabTextBox.SelectionStart = CInt(X2)
                     T1 = 0
-                    T1 = InStr(SelectedText, Chr(13))
+                    T1 = InStr(SelectedText, vbCr)
 
                     ' T1 is TabWidth + 5 minus the column, so T1 > TabWidth + 2 means columns 0 to
                     ' 2. In that case the caret jumps to column 3 and the character is dropped. T1
@@ -439,7 +439,7 @@ errorhandler:
                     TabTextBox.DeselectAll()
                     TabTextBox.SelectionStart = CInt(X2)
                     T1 = 0
-                    T1 = InStr(SelectedText, Chr(13))
+                    T1 = InStr(SelectedText, vbCr)
                     ' T1 < 2 refuses typing at column TabWidth + 4, right before the CR, and on
                     ' the last line (T1 = 0).
                     If T1 < 2 Then
