@@ -16,7 +16,6 @@ Escape:
 
         Dim N As Integer = 0
         Dim AnswerIsNum As Boolean = True
-        Dim TabTextBoxWidth As Single = 0.0
         Dim AnswerString As String = ""
         Dim SpaceString2 As String = ""
         WidthSet = False

@@ -15,14 +15,10 @@ Partial Public Class FormMain
         Dim A4 As String = ""
         Dim A5 As String = ""
         Dim A6 As String = ""
-        Dim FileLength As Integer
         Dim F As Single = 0
         Dim OLD As Boolean = False
         Dim StartString As String
-        Dim Where As Single
         Dim B4 As String
-        Dim MajorVersionNumber As String = ""
-        Dim MajorVersionNumberConverted As Integer = 0
         ' When Skip is False, record the instrument currently checked in the menus so it can be
         ' restored if the dialog is cancelled or an unknown file is declined. Skip is True only
         ' after a file was opened read-only, and then the earlier snapshot is kept.
@@ -380,8 +376,6 @@ Partial Public Class FormMain
                 C2 = InStr(A4, " ")
                 A5 = Microsoft.VisualBasic.Left(A4, C2 - 1)
                 Blank_Lines_At_Top = A5
-                Dim L1 As Single = 0
-                L1 = Len(A4)
                 A5 = Microsoft.VisualBasic.Mid(A4, C2 + 1)
                 Blank_Lines_Between_Staffs = A5
                 ' OLD marks the blank-line counts as already set, so the generic parse after the
@@ -554,8 +548,6 @@ NotNew:
                 ' length -1 and raises an error.
                 A5 = Microsoft.VisualBasic.Left(A4, C1 - 1)
                 Blank_Lines_At_Top = A5
-                Dim L1 As Single = 0
-                L1 = Len(A4)
                 A5 = Microsoft.VisualBasic.Mid(A4, C1 + 1)
                 Blank_Lines_Between_Staffs = A5
             Else

@@ -14,10 +14,8 @@ Partial Public Class FormMain
         Dim NS As Integer
         Dim StringCount As Single
         Dim LineStart As Single
-        Dim SpaceStr As String
         Dim u As String
         Dim K As Integer
-        Dim J As Integer
 
         On Error GoTo Catch3
 
@@ -28,7 +26,6 @@ Partial Public Class FormMain
         NS = 0
         StringCount = 0
         LineStart = 0
-        SpaceStr = ""
         SpaceString = ""
         TabString = ""
 
@@ -342,19 +339,15 @@ Catch3:
         Dim StartI As Integer
         Dim Numb As Integer
         Dim Cnt As Integer
-        Dim InstStr As String
         Dim ColonI As Integer
         Dim BarI As Integer
         Dim RightPart As String
         Dim LeftPart As String
-        Dim sq1Pos As Integer
         Dim sq1 As Integer
         Dim Fulline As String
         Dim actlB As Integer
         Dim Touch1 As Integer
         Dim sq3 As String
-        Dim sq4 As String
-        Dim VertPos As Single
         Dim FirstBar As Integer
         Dim FirstLine As String
         Dim CounterI As Integer
@@ -365,24 +358,19 @@ Catch3:
         StartI = 0
         Numb = 1
         Cnt = 0
-        InstStr = ""
         ColonI = 0
         BarI = 0
         RightPart = ""
         LeftPart = ""
-        sq1Pos = 0
         sq1 = 0
         Fulline = ""
         actlB = 0
         Touch1 = 0
         sq3 = ""
-        sq4 = ""
-        VertPos = 0
         FirstBar = 0
         FirstLine = ""
         CounterI = 1
 
-        InstStr = ""
         LinePosition = 0
         LineImage = ""
         CursorPosition = 0
@@ -430,9 +418,6 @@ Catch3:
             TabTextBox.SelectionLength = TabWidth + 6
             LinePosition = TabTextBox.SelectionStart
             FirstLine = TabTextBox.SelectedText
-            If StartI = 1 Then
-                VertPos = LinePosition
-            End If
             ' Recovers the caret column from BarI. A column below 5 or above TabWidth + 1 counts
             ' as outside a measure even when the line has a bar.
             CursorPosition = TabWidth + 5 - BarI
@@ -506,10 +491,9 @@ Catch3:
                 Else
                     LeftPart = Mid(LeftPart, CounterI)
                 End If
-                sq4 = LeftPart & RightPart
                 ' Entries are filled from index 1 up to the string count, one per string from the
                 ' top line down. Index 0 is not used.
-                MeasureSave(StartI) = sq4
+                MeasureSave(StartI) = LeftPart & RightPart
                 TabTextBox.SelectionStart = Touch1 + TabWidth + 6
             Next
         Else
@@ -530,12 +514,10 @@ Catch1:
         Dim StringsStr As String
         Dim Numb As Integer
         Dim Cnt As Integer
-        Dim InstStr As String
         Dim BarI As Integer
         Dim sq1 As Integer
         Dim Touch1 As Integer
         Dim FullLine As String
-        Dim sq4 As String
         Dim VertPos As Single
         Dim FirstBar As Integer
         Dim LengthI As Integer
@@ -546,12 +528,10 @@ Catch1:
         StringsStr = ""
         Numb = 1
         Cnt = 0
-        InstStr = ""
         BarI = 0
         sq1 = 0
         Touch1 = 0
         FullLine = ""
-        sq4 = ""
         VertPos = 0
         FirstBar = 0
         LengthI = 0

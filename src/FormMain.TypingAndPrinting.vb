@@ -181,8 +181,6 @@ errorhandler:
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabTextBox.KeyPress
         On Error GoTo errorhandler
         Dim SelectedText As String = " "
-        Dim NewSelectedText As String = " "
-        Dim CurrentLine As String = " "
         Dim X2 As Single
         Dim X3 As Single
         Dim X4 As Single
@@ -532,11 +530,6 @@ errorhandler:
                 pageHeight = pageWidth
                 pageWidth = tmp
             End If
-
-            ' the number of lines of text that'll fit on the page, assuming that
-            ' linefeed is automatic and doesn't have to be added to strings sent
-            ' to e.Graphics.DrawString, else set to 1
-            Dim linesPerPage As Integer = CInt(pageHeight / printFont.Height)
 
             ' prepare variables for tracking GUI object
             Dim printRect As New RectangleF(leftMargin, topMargin, pageWidth, pageHeight)
