@@ -1,10 +1,6 @@
 Partial Public Class FormMain
 	Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
 #Region "Edit Menu"
 
 	''' <summary>
@@ -20,7 +16,7 @@ Partial Public Class FormMain
 		Else
 			Dim Count As Single
 			Dim Count2 As Single
-			Dim Instr As Single
+			Dim CarPosition As Single
 			Dim InstrCount As Integer
 			Dim Location As Integer
 			Dim LocationSave As Integer
@@ -35,14 +31,14 @@ Partial Public Class FormMain
 			Selected = TabTextBox.SelectedText
 			TabTextBox.DeselectAll()
 			TabTextBox.SelectionStart = Location
-			Instr = 0.0F
-			Instr = Microsoft.VisualBasic.InStr(Selected, vbCr)
+			CarPosition = 0.0F
+			CarPosition = InStr(Selected, vbCr)
 
-			' Instr is TabWidth + 5 minus the cursor column. With TabWidth 20, the accepted Instr
-			' of 4 to 23 means columns 2 to 21.
-			If Instr > 0 Then
-				If Instr <= (TabWidth + 3) Then
-					If Instr > 3 Then
+			' CarPosition is TabWidth + 5 minus the cursor column. With TabWidth 20, the accepted
+			' CarPosition of 4 to 23 means columns 2 to 21.
+			If CarPosition > 0 Then
+				If CarPosition <= (TabWidth + 3) Then
+					If CarPosition > 3 Then
 						Count2 = 1
 						' Copy overwrites the user's clipboard, because Paste below takes the mark
 						' from it.
@@ -117,7 +113,7 @@ ErrorHandler:
 		Else
 			Dim Count As Single
 			Dim Count2 As Single
-			Dim Instr As Single
+			Dim CarPosition As Single
 			Dim InstrCount As Integer
 			Dim Location As Integer
 			Dim Selected As String
@@ -129,13 +125,13 @@ ErrorHandler:
 			Selected = TabTextBox.SelectedText
 			TabTextBox.DeselectAll()
 			TabTextBox.SelectionStart = Location
-			Instr = 0.0F
-			Instr = Microsoft.VisualBasic.InStr(Selected, vbCr)
+			CarPosition = 0.0F
+			CarPosition = InStr(Selected, vbCr)
 
-			If Instr > 0 Then
-				If Instr <= (TabWidth + 3) Then
+			If CarPosition > 0 Then
+				If CarPosition <= (TabWidth + 3) Then
 					' With TabWidth 20, columns 2 to 22 are accepted.
-					If Instr > 2 Then
+					If CarPosition > 2 Then
 						StringLength = StringsLbl.Text
 
 						If StringLength = "CS" Then
@@ -197,7 +193,7 @@ ErrorHandler:
 		Else
 			Dim Count As Single
 			Dim Count2 As Single
-			Dim Instr As Single
+			Dim CarPosition As Single
 			Dim InstrCount As Integer
 			Dim Location As Integer
 			Dim LocationSave As Integer
@@ -209,13 +205,13 @@ ErrorHandler:
 			Selected = TabTextBox.SelectedText
 			TabTextBox.DeselectAll()
 			TabTextBox.SelectionStart = Location
-			Instr = 0.0F
-			Instr = Microsoft.VisualBasic.InStr(Selected, vbCr)
+			CarPosition = 0.0F
+			CarPosition = InStr(Selected, vbCr)
 
-			If Instr > 0 Then
+			If CarPosition > 0 Then
 				' With TabWidth 20, columns 3 to 22 are accepted.
-				If Instr <= (TabWidth + 2) Then
-					If Instr > 2 Then
+				If CarPosition <= (TabWidth + 2) Then
+					If CarPosition > 2 Then
 						Count2 = 1
 						PipeTxtBox.SelectAll()
 						PipeTxtBox.Copy()
@@ -278,7 +274,7 @@ ErrorHandler:
 		Else
 			Dim Count As Single
 			Dim Count2 As Single
-			Dim Instr As Single
+			Dim CarPosition As Single
 			Dim InstrCount As Integer
 			Dim Location As Integer
 			Dim Selected As String
@@ -290,13 +286,13 @@ ErrorHandler:
 			Selected = TabTextBox.SelectedText
 			TabTextBox.DeselectAll()
 			TabTextBox.SelectionStart = Location
-			Instr = 0.0F
-			Instr = Microsoft.VisualBasic.InStr(Selected, vbCr)
+			CarPosition = 0.0F
+			CarPosition = InStr(Selected, vbCr)
 
-			' There is no Instr > 0 test here. A cursor on a last line without a CR fails Instr >
-			' 2 and goes to the warning branch.
-			If Instr <= (TabWidth + 2) Then
-				If Instr > 2 Then
+			' There is no CarPosition > 0 test here. A cursor on a last line without a CR fails
+			' CarPosition > 2 and goes to the warning branch.
+			If CarPosition <= (TabWidth + 2) Then
+				If CarPosition > 2 Then
 					StringLength = StringsLbl.Text
 
 					If StringLength = "CS" Then
