@@ -337,17 +337,17 @@ Catch3:
 
         Dim StringsStr As String
         Dim StartI As Integer
-        Dim Numb As Integer
+        Dim InMeasure As Integer
         Dim Cnt As Integer
         Dim ColonI As Integer
-        Dim BarI As Integer
+        Dim CrI As Integer
         Dim RightPart As String
         Dim LeftPart As String
-        Dim sq1 As Integer
-        Dim Fulline As String
-        Dim actlB As Integer
-        Dim Touch1 As Integer
-        Dim sq3 As String
+        Dim PipeI As Integer
+        Dim FullLine As String
+        Dim LinePipeI As Integer
+        Dim StringCaret As Integer
+        Dim AfterLastPipe As String
         Dim FirstBar As Integer
         Dim FirstLine As String
         Dim CounterI As Integer
@@ -356,17 +356,17 @@ Catch3:
 
         StringsStr = ""
         StartI = 0
-        Numb = 1
+        InMeasure = 1
         Cnt = 0
         ColonI = 0
-        BarI = 0
+        CrI = 0
         RightPart = ""
         LeftPart = ""
-        sq1 = 0
-        Fulline = ""
-        actlB = 0
-        Touch1 = 0
-        sq3 = ""
+        PipeI = 0
+        FullLine = ""
+        LinePipeI = 0
+        StringCaret = 0
+        AfterLastPipe = ""
         FirstBar = 0
         FirstLine = ""
         CounterI = 1
@@ -401,89 +401,89 @@ Catch3:
 
         For StartI = 1 To Cnt
             FirstLine = ""
-            Touch1 = TabTextBox.SelectionStart
+            StringCaret = TabTextBox.SelectionStart
             ' Under Mono a selection that is moved and then given the same length again comes
             ' back empty, so each line is selected afresh.
             TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             FirstLine = TabTextBox.SelectedText
-            BarI = 0
-            BarI = InStr(FirstLine, vbCr)
+            CrI = 0
+            CrI = InStr(FirstLine, vbCr)
             ' The CR sits at 1-based position TabWidth + 5 of a line, so in a window opened at
             ' column c it is found at TabWidth + 5 - c, and this moves back to the line start.
-            ' With TabWidth 40 and the caret at column 10, BarI is 35 and the start is Touch1 -
-            ' 10.
-            TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
+            ' With TabWidth 40 and the caret at column 10, CrI is 35 and the start is
+            ' StringCaret - 10.
+            TabTextBox.SelectionStart = CrI + StringCaret - (TabWidth + 5)
             TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             LinePosition = TabTextBox.SelectionStart
             FirstLine = TabTextBox.SelectedText
-            ' Recovers the caret column from BarI. A column below 5 or above TabWidth + 1 counts
+            ' Recovers the caret column from CrI. A column below 5 or above TabWidth + 1 counts
             ' as outside a measure even when the line has a bar.
-            CursorPosition = TabWidth + 5 - BarI
-            actlB = InStr(FirstLine, "|")
+            CursorPosition = TabWidth + 5 - CrI
+            LinePipeI = InStr(FirstLine, "|")
             If CursorPosition < 5 Or CursorPosition > TabWidth + 1 Then
-                actlB = 0
+                LinePipeI = 0
             End If
-            ' One string outside a measure clears Numb, so nothing is copied and Dialog22 is shown
-            ' instead. The walk still steps down through every string.
-            If actlB = 0 Then
-                Numb = 0
-                TabTextBox.SelectionStart = Touch1 + TabWidth + 6
+            ' One string outside a measure clears InMeasure, so nothing is copied and Dialog22 is
+            ' shown instead. The walk still steps down through every string.
+            If LinePipeI = 0 Then
+                InMeasure = 0
+                TabTextBox.SelectionStart = StringCaret + TabWidth + 6
             Else
-                TabTextBox.SelectionStart = Touch1 + TabWidth + 6
+                TabTextBox.SelectionStart = StringCaret + TabWidth + 6
             End If
         Next
         TabTextBox.DeselectAll()
         TabTextBox.SelectionStart = FirstBar
-        If Numb = 1 Then
+        If InMeasure = 1 Then
             For StartI = 1 To Cnt
                 CounterI = 1
-                Touch1 = TabTextBox.SelectionStart
+                StringCaret = TabTextBox.SelectionStart
                 TabTextBox.DeselectAll()
                 TabTextBox.SelectionLength = TabWidth + 6
-                Fulline = TabTextBox.SelectedText
-                TabTextBox.SelectionStart = Touch1
-                BarI = 0
-                BarI = InStr(Fulline, vbCr)
-                TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
+                FullLine = TabTextBox.SelectedText
+                TabTextBox.SelectionStart = StringCaret
+                CrI = 0
+                CrI = InStr(FullLine, vbCr)
+                TabTextBox.SelectionStart = CrI + StringCaret - (TabWidth + 5)
                 LinePosition = TabTextBox.SelectionStart
-                CursorPosition = TabWidth + 5 - BarI
+                CursorPosition = TabWidth + 5 - CrI
                 TabTextBox.DeselectAll()
                 TabTextBox.SelectionLength = TabWidth + 6
                 LineImage = TabTextBox.SelectedText
                 TabTextBox.DeselectAll()
                 RightPart = Mid(LineImage, CursorPosition + 1)
                 ColonI = 0
-                sq1 = 0
+                PipeI = 0
                 ColonI = InStr(RightPart, ":")
-                sq1 = InStr(RightPart, "|")
+                PipeI = InStr(RightPart, "|")
                 ' The measure ends at whichever of "|" or ":" comes first after the caret. With no
                 ' ":" it ends at the next "|".
-                If sq1 <> 0 And ColonI <> 0 Then
-                    If sq1 < ColonI Then
-                        RightPart = Strings.Left(RightPart, sq1 - 1)
+                If PipeI <> 0 And ColonI <> 0 Then
+                    If PipeI < ColonI Then
+                        RightPart = Strings.Left(RightPart, PipeI - 1)
                     Else
                         RightPart = Strings.Left(RightPart, ColonI - 1)
                     End If
                 Else
-                    RightPart = Strings.Left(RightPart, sq1 - 1)
+                    RightPart = Strings.Left(RightPart, PipeI - 1)
                 End If
                 LeftPart = Strings.Left(LineImage, CursorPosition)
-                sq3 = LeftPart
-                sq1 = 1
-                While sq1 <> 0
-                    sq1 = InStr(sq3, "|")
-                    If sq1 <> 0 Then
-                        sq3 = Mid(sq3, sq1 + 1)
+                AfterLastPipe = LeftPart
+                PipeI = 1
+                While PipeI <> 0
+                    PipeI = InStr(AfterLastPipe, "|")
+                    If PipeI <> 0 Then
+                        AfterLastPipe = Mid(AfterLastPipe, PipeI + 1)
                         ' CounterI ends one past the position of the last "|" in LeftPart, so the
                         ' copy starts just after that bar line. For "E |--|--" the last bar is at
                         ' 6 and the kept part is "--".
-                        CounterI = CounterI + sq1
+                        CounterI = CounterI + PipeI
                     End If
                 End While
                 ColonI = 0
-                ColonI = InStr(sq3, ":")
+                ColonI = InStr(AfterLastPipe, ":")
                 ' A ":" after the last bar, as in a "|:" sign, is skipped one more character so it
                 ' is not taken into the measure.
                 If ColonI <> 0 Then
@@ -494,7 +494,7 @@ Catch3:
                 ' Entries are filled from index 1 up to the string count, one per string from the
                 ' top line down. Index 0 is not used.
                 MeasureSave(StartI) = LeftPart & RightPart
-                TabTextBox.SelectionStart = Touch1 + TabWidth + 6
+                TabTextBox.SelectionStart = StringCaret + TabWidth + 6
             Next
         Else
             Dialog22.ShowDialog()
@@ -512,30 +512,30 @@ Catch1:
         'paste a previously copied bar line selection
 
         Dim StringsStr As String
-        Dim Numb As Integer
+        Dim InMeasure As Integer
         Dim Cnt As Integer
-        Dim BarI As Integer
-        Dim sq1 As Integer
-        Dim Touch1 As Integer
+        Dim CrI As Integer
+        Dim StartI As Integer
+        Dim StringCaret As Integer
         Dim FullLine As String
         Dim VertPos As Single
         Dim FirstBar As Integer
         Dim LengthI As Integer
-        Dim actlB As Integer
+        Dim LinePipeI As Integer
 
         On Error GoTo Catch2
 
         StringsStr = ""
-        Numb = 1
+        InMeasure = 1
         Cnt = 0
-        BarI = 0
-        sq1 = 0
-        Touch1 = 0
+        CrI = 0
+        StartI = 0
+        StringCaret = 0
         FullLine = ""
         VertPos = 0
         FirstBar = 0
         LengthI = 0
-        actlB = 0
+        LinePipeI = 0
 
         If T2 = 1 Then
             Dialog21.ShowDialog()
@@ -560,28 +560,28 @@ Catch1:
 
         LengthI = Len(MeasureSave(1))
 
-        For sq1 = 1 To Cnt
+        For StartI = 1 To Cnt
             FullLine = ""
-            Touch1 = TabTextBox.SelectionStart
+            StringCaret = TabTextBox.SelectionStart
             TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             FullLine = TabTextBox.SelectedText
-            BarI = 0
-            BarI = InStr(FullLine, vbCr)
-            TabTextBox.SelectionStart = BarI + Touch1 - (TabWidth + 5)
+            CrI = 0
+            CrI = InStr(FullLine, vbCr)
+            TabTextBox.SelectionStart = CrI + StringCaret - (TabWidth + 5)
             TabTextBox.DeselectAll()
             TabTextBox.SelectionLength = TabWidth + 6
             LinePosition = TabTextBox.SelectionStart
             FullLine = TabTextBox.SelectedText
-            If sq1 = 1 Then
+            If StartI = 1 Then
                 VertPos = LinePosition
             End If
-            CursorPosition = TabWidth + 5 - BarI
-            actlB = InStr(FullLine, "|")
+            CursorPosition = TabWidth + 5 - CrI
+            LinePipeI = InStr(FullLine, "|")
             ' Columns 0 to 2 hold the label and the opening bar, so the caret must be at column 3
             ' or later.
             If CursorPosition < 3 Then
-                actlB = 0
+                LinePipeI = 0
             End If
             ' A staff line holds the label at columns 0 and 1, the opening bar at 2 and the
             ' closing bar at TabWidth + 3. A measure of length L written from column c leaves the
@@ -593,28 +593,28 @@ Catch1:
                 TabTextBox.SelectionStart = FirstBar
                 Exit Sub
             Else
-                If actlB = 0 Then
-                    Numb = 0
+                If LinePipeI = 0 Then
+                    InMeasure = 0
                     ' Setting the loop variable to Cnt ends the check at the first string that
                     ' fails.
-                    sq1 = Cnt
+                    StartI = Cnt
                 Else
-                    TabTextBox.SelectionStart = Touch1 + TabWidth + 6
+                    TabTextBox.SelectionStart = StringCaret + TabWidth + 6
                 End If
             End If
         Next
 
         TabTextBox.DeselectAll()
         TabTextBox.SelectionStart = FirstBar
-        If Numb = 1 Then
+        If InMeasure = 1 Then
             ' Every string is pasted at the one column CursorPosition found during the check. The
             ' lines below start at VertPos plus whole strides.
-            For sq1 = 1 To Cnt
+            For StartI = 1 To Cnt
                 FullLine = ""
                 TabTextBox.SelectionStart = VertPos
                 TabTextBox.SelectionLength = TabWidth + 6
                 LineImage = TabTextBox.SelectedText
-                FullLine = MeasureSave(sq1)
+                FullLine = MeasureSave(StartI)
                 ' The Mid statement overwrites characters in place and never changes the string
                 ' length, so the line keeps the TabWidth + 6 stride.
                 Mid(LineImage, CursorPosition + 1) = FullLine
