@@ -3,8 +3,8 @@ Partial Public Class FormMain
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         On Error GoTo ERR_HANDLER
-        Dim Temp As String
-        Temp = FileNameLbl.Text
+        Dim FilePath As String
+        FilePath = FileNameLbl.Text
 
         ' When T2 is 1, Dialog8 is shown instead of saving. The instrument choices set T2 back to
         ' 0.
@@ -15,15 +15,15 @@ Partial Public Class FormMain
             ' If SaveFileAs leaves the label empty, the previous name is put back so the title
             ' keeps showing the last file.
             If FileNameLbl.Text = "" Then
-                FileNameLbl.Text = Temp
+                FileNameLbl.Text = FilePath
             Else
-                Temp = FileNameLbl.Text
+                FilePath = FileNameLbl.Text
             End If
 
-            If Temp = "" Then
+            If FilePath = "" Then
                 FileTitle = ""
             Else
-                FileTitle = Temp
+                FileTitle = FilePath
                 Dim Place As Integer = 0
                 ' Drops the last four characters as the extension, then the loop below strips
                 ' every folder. For C:\Tabs\song.txt this gives C:\Tabs\song, then Tabs\song, then
@@ -31,21 +31,21 @@ Partial Public Class FormMain
                 Place = Len(FileTitle) - 4
                 FileTitle = Strings.Left(FileTitle, Place)
 
-                Dim Temp4 As Integer = 0
+                Dim BackslashPos As Integer = 0
 
 ReTest:
 
-                Temp4 = InStr(FileTitle, "\")
+                BackslashPos = InStr(FileTitle, "\")
 
-                If Temp4 = 0 Then
+                If BackslashPos = 0 Then
                     'No Action Required
                 Else
                     ' Place counts the characters after the backslash, so Right keeps only the
                     ' part past it.
-                    Place = Len(FileTitle) - Temp4
+                    Place = Len(FileTitle) - BackslashPos
                     FileTitle = Strings.Right(FileTitle, Place)
-                    Temp4 = 0
-                    Temp4 = InStr(FileTitle, "\")
+                    BackslashPos = 0
+                    BackslashPos = InStr(FileTitle, "\")
                     GoTo ReTest
                 End If
             End If
@@ -73,7 +73,7 @@ ERR_HANDLER:
         On Error GoTo ERR_HANDLER
 
         Dim CheckTabChar As String = " "
-        Dim Temp_A19 As Integer
+        Dim TopStringStart As Integer
         PositionStart = StaffEnd
         PositionEnd = False
 
@@ -86,7 +86,7 @@ DoStaffMissingCheck:
         CheckTabChar = TabTextBox.SelectedText
         TabTextBox.DeselectAll()
         TabTextBox.SelectionStart = PositionStart
-        Temp_A19 = PositionStart
+        TopStringStart = PositionStart
         If CheckTabChar = Note Then
             ' Backs up one line so that Tablature(0) gets the marking line and Tablature(1) to
             ' Tablature(numofstrings) get the string lines.
@@ -107,7 +107,7 @@ DoStaffMissingCheck:
             StaffEnd = PositionStart
             ' PositionStart goes back to the start of the top string line for playback, and Pos =
             ' 1 is its first column in Mid's 1-based counting.
-            PositionStart = Temp_A19
+            PositionStart = TopStringStart
             Pos = 1
             TabTextBox.SelectionStart = PositionStart
         ElseIf CheckTabChar = "" Then
@@ -412,17 +412,17 @@ ERR_HANDLER:
         StaffEnd = 0
         SelectedItem = "0"
 
-        Dim Temp3 As String
-        Temp3 = StringsLbl.Text
+        Dim StringsStr As String
+        StringsStr = StringsLbl.Text
         ' Only the first character of the label counts: "4B" gives 4 strings and "X" gives 12.
-        Temp3 = LSet(Temp3, 1)
-        If Temp3 = "X" Then
+        StringsStr = LSet(StringsStr, 1)
+        If StringsStr = "X" Then
             numofstrings = 12
         Else
-            numofstrings = Temp3
+            numofstrings = StringsStr
         End If
 
-        Dim TempMovingZ As String
+        Dim RestOfLine As String
         MovingZ = 0
 
 TheStart:
@@ -446,11 +446,11 @@ TheStart:
         If MovingZ <= EndZ Then
             TabTextBox.SelectionStart = PositionStart
             TabTextBox.SelectionLength = TabWidth + 3 - NoteLength
-            TempMovingZ = TabTextBox.SelectedText
+            RestOfLine = TabTextBox.SelectedText
             ' InStr gives the 1-based place of the next bar line, so MovingZ lands just past it.
             ' For PositionStart 103 with the bar line fifth, NoteLength is 5, Play reads 103 to
             ' 107, and the next bar starts at 108.
-            NoteLength = InStr(TempMovingZ, "|")
+            NoteLength = InStr(RestOfLine, "|")
 
             MovingZ = PositionStart + NoteLength
 
