@@ -2,23 +2,23 @@ Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        ' Any runtime error, including a failed file read, jumps to ErrorHander, which only shows
+        ' Any runtime error, including a failed file read, jumps to ErrorHandler, which only shows
         ' a message. Menus and fields changed before the error stay changed.
-        On Error GoTo ErrorHander:
-        Dim T As Single
+        On Error GoTo ErrorHandler:
+        Dim CrI As Single
         Dim StringNotes As String = ""
-        Dim T3 As String = ""
-        Dim C5 As Single = 0
-        Dim C6 As Single = 0
+        Dim HeaderText As String = ""
+        Dim MarksLength As Single = 0
+        Dim NotesLength As Single = 0
         Dim C1 As Single = 0
-        Dim C2 As Single = 0
-        Dim A4 As String = ""
+        Dim SpaceI As Single = 0
+        Dim CountsText As String = ""
         Dim A5 As String = ""
-        Dim A6 As String = ""
-        Dim F As Single = 0
-        Dim OLD As Boolean = False
+        Dim AfterColon As String = ""
+        Dim HeaderStart As Single = 0
+        Dim CountsRead As Boolean = False
         Dim StartString As String
-        Dim B4 As String
+        Dim InstCode As String
         ' When Skip is False, record the instrument currently checked in the menus so it can be
         ' restored if the dialog is cancelled or an unknown file is declined. Skip is True only
         ' after a file was opened read-only, and then the earlier snapshot is kept.
@@ -296,25 +296,26 @@ Partial Public Class FormMain
         TabTextBox.SelectionStart = 0
         TabTextBox.SelectionLength = 306
         StartString = TabTextBox.SelectedText
-        T = 0
-        T = InStr(StartString, vbCrLf)
-        TabWidth = T - 5
+        CrI = 0
+        CrI = InStr(StartString, vbCrLf)
+        TabWidth = CrI - 5
         StaffLengthTextBox.Text = TabWidth
         TabTextBox.SelectionStart = 0
         ' TabWidth + 6 is the 0-based start of the second line. With the CR at 1-based 45, the LF
-        ' sits at 0-based 45 and the second line begins at 46 = 40 + 6. F keeps this offset, and
-        ' the reads at F, F+3 and F+7 are all measured from it.
+        ' sits at 0-based 45 and the second line begins at 46 = 40 + 6. HeaderStart keeps this
+        ' offset, and the reads at HeaderStart, HeaderStart+3 and HeaderStart+7 are all measured
+        ' from it.
         TabTextBox.SelectionStart = (TabWidth + 6)
-        F = TabTextBox.SelectionStart
+        HeaderStart = TabTextBox.SelectionStart
         T1 = 0
         ' The first two characters of the second line hold the instrument code matched by the
         ' Select Case below.
         TabTextBox.SelectionLength = 2
-        B4 = ""
-        B4 = TabTextBox.SelectedText
-        ' Offset F+3, skipping F+2, holds a three-character version string that is compared with
-        ' Version further down.
-        TabTextBox.SelectionStart = F + 3
+        InstCode = ""
+        InstCode = TabTextBox.SelectedText
+        ' Offset HeaderStart+3, skipping HeaderStart+2, holds a three-character version string that
+        ' is compared with Version further down.
+        TabTextBox.SelectionStart = HeaderStart + 3
         TabTextBox.SelectionLength = 3
         T4 = ""
         T4 = TabTextBox.SelectedText
@@ -347,7 +348,7 @@ Partial Public Class FormMain
         ' T1 acts as a recognised flag: every case sets it to 1, so any code not listed leaves it
         ' 0 and sends the file to the read-only prompt. A digit followed by a space counts as the
         ' same instrument as its lettered form: 6, 7, 8 and X as guitar, 4 and 5 as bass.
-        Select Case B4
+        Select Case InstCode
             Case "CS"
                 Skip = False
                 T1 = 1
@@ -355,46 +356,46 @@ Partial Public Class FormMain
                 StringNumTextBox.Text = "CS"
                 InstType = "C"
                 CustomToolStripMenuItem.Checked = True
-                TabTextBox.SelectionStart = (F + 7)
+                TabTextBox.SelectionStart = (HeaderStart + 7)
                 TabTextBox.SelectionLength = 100
-                T3 = TabTextBox.SelectedText
-                ' For custom tunings the text from F+7 holds the note letters and sharp/flat
-                ' marks, a colon, the two blank-line counts, then a second colon.
-                C1 = InStr(T3, ":")
+                HeaderText = TabTextBox.SelectedText
+                ' For custom tunings the text from HeaderStart+7 holds the note letters and
+                ' sharp/flat marks, a colon, the two blank-line counts, then a second colon.
+                C1 = InStr(HeaderText, ":")
                 ' With a full 100-character selection this keeps characters C1 + 2 to 100. A colon
-                ' at 13 keeps Right(T3, 86), characters 15 to 100. A5 is a String, so the InStr
-                ' result below is stored as text and converted back when used as a number.
-                A6 = Microsoft.VisualBasic.Right(T3, (99 - C1))
-                A5 = InStr(A6, ":")
+                ' at 13 keeps Right(HeaderText, 86), characters 15 to 100. A5 is a String, so the
+                ' InStr result below is stored as text and converted back when used as a number.
+                AfterColon = Microsoft.VisualBasic.Right(HeaderText, (99 - C1))
+                A5 = InStr(AfterColon, ":")
                 ' No second colon means the counts are absent, so the defaults 4 and 3 are used,
                 ' the same ones the non-custom path falls back to.
                 If A5 = 0 Then GoTo OtherWay:
-                A4 = Microsoft.VisualBasic.Left(A6, A5 - 1)
+                CountsText = Microsoft.VisualBasic.Left(AfterColon, A5 - 1)
                 ' The counts are split at the first space, top count first, so "2 1" gives 2 lines
-                ' at the top and 1 between staffs. With no space C2 is 0, Left gets length -1, and
-                ' the error goes to ErrorHander.
-                C2 = InStr(A4, " ")
-                A5 = Microsoft.VisualBasic.Left(A4, C2 - 1)
+                ' at the top and 1 between staffs. With no space SpaceI is 0, Left gets length -1,
+                ' and the error goes to ErrorHandler.
+                SpaceI = InStr(CountsText, " ")
+                A5 = Microsoft.VisualBasic.Left(CountsText, SpaceI - 1)
                 Blank_Lines_At_Top = A5
-                A5 = Microsoft.VisualBasic.Mid(A4, C2 + 1)
+                A5 = Microsoft.VisualBasic.Mid(CountsText, SpaceI + 1)
                 Blank_Lines_Between_Staffs = A5
-                ' OLD marks the blank-line counts as already set, so the generic parse after the
-                ' Select is skipped for custom files.
-                OLD = True
+                ' CountsRead marks the blank-line counts as already set, so the generic parse after
+                ' the Select is skipped for custom files.
+                CountsRead = True
                 GoTo NotNew:
 OtherWay:
                 Blank_Lines_At_Top = 4
                 Blank_Lines_Between_Staffs = 3
-                OLD = True
+                CountsRead = True
 NotNew:
                 ' The text before the first colon is split in half, notes first, then the same
-                ' number of sharp/flat marks. A colon at 13 leaves 12 characters, giving 6 notes
-                ' and 6 marks. C6 is Single, so an odd count gives a fractional length that Left
-                ' and Mid convert to whole numbers.
-                C6 = (C1 - 1) / 2
-                C5 = C1 - 1 - C6
-                StringNotes = Microsoft.VisualBasic.Left(T3, C6)
-                CustomSharpFlat = Microsoft.VisualBasic.Mid(T3, C6 + 1, C5)
+                ' number of sharp/flat marks. A colon at 13 leaves 12 characters, giving 6 notes and
+                ' 6 marks. NotesLength is Single, so an odd count gives a fractional length that
+                ' Left and Mid convert to whole numbers.
+                NotesLength = (C1 - 1) / 2
+                MarksLength = C1 - 1 - NotesLength
+                StringNotes = Microsoft.VisualBasic.Left(HeaderText, NotesLength)
+                CustomSharpFlat = Microsoft.VisualBasic.Mid(HeaderText, NotesLength + 1, MarksLength)
                 CustomTextBox5.Text = StringNotes
                 CustomSharpFlat5.Text = CustomSharpFlat
                 CustomTextBox5.SelectionStart = 0
@@ -533,22 +534,22 @@ NotNew:
                 TwelveToolStripMenuItem2.Checked = True
                 BassToolStripMenuItem.Checked = True
         End Select
-        ' Non-custom files keep the blank-line counts at F+7, before the first colon, as "top
-        ' between". C1 is Single, so comparing it with Nothing tests for 0, meaning no colon was
-        ' found, and the defaults 4 and 3 then apply.
-        If OLD = False Then
-            TabTextBox.SelectionStart = F + 7
+        ' Non-custom files keep the blank-line counts at HeaderStart+7, before the first colon, as
+        ' "top between". C1 is Single, so comparing it with Nothing tests for 0, meaning no colon
+        ' was found, and the defaults 4 and 3 then apply.
+        If CountsRead = False Then
+            TabTextBox.SelectionStart = HeaderStart + 7
             TabTextBox.SelectionLength = 100
-            T3 = TabTextBox.SelectedText
-            C1 = InStr(T3, ":")
+            HeaderText = TabTextBox.SelectedText
+            C1 = InStr(HeaderText, ":")
             If C1 <> Nothing Then
-                A4 = Microsoft.VisualBasic.Left(T3, C1 - 1)
-                C1 = InStr(A4, " ")
+                CountsText = Microsoft.VisualBasic.Left(HeaderText, C1 - 1)
+                C1 = InStr(CountsText, " ")
                 ' As in the custom path, the two counts must be separated by a space, or Left gets
                 ' length -1 and raises an error.
-                A5 = Microsoft.VisualBasic.Left(A4, C1 - 1)
+                A5 = Microsoft.VisualBasic.Left(CountsText, C1 - 1)
                 Blank_Lines_At_Top = A5
-                A5 = Microsoft.VisualBasic.Mid(A4, C1 + 1)
+                A5 = Microsoft.VisualBasic.Mid(CountsText, C1 + 1)
                 Blank_Lines_Between_Staffs = A5
             Else
                 Blank_Lines_At_Top = 4
@@ -839,7 +840,7 @@ ItsSoNew:
             End If
         End If
         Exit Sub
-ErrorHander:
+ErrorHandler:
         MsgBox("error in OpenToolStripMenuItem_Click", MsgBoxStyle.Critical)
 
     End Sub
