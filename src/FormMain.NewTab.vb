@@ -57,9 +57,7 @@ Escape:
         If AnswerString = "" Then
             TabTextBox.Clear()
             Beep()
-            If Dialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-            End If
+            Dialog3.ShowDialog()
             ChangeLbl.Text = "0"
             FileTitle = ""
             FileNameLbl.Text = ""
@@ -78,9 +76,7 @@ Escape:
         If AnswerIsNum = 0 Then
             TabTextBox.Clear()
             Beep()
-            If Dialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-            End If
+            Dialog3.ShowDialog()
             ChangeLbl.Text = "0"
             FileTitle = ""
             FileNameLbl.Text = ""
@@ -100,9 +96,7 @@ Escape:
         If AnswerString < 71 Or AnswerString > 250 Then
             TabTextBox.Clear()
             Beep()
-            If Dialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-            End If
+            Dialog3.ShowDialog()
             ChangeLbl.Text = "0"
             FileTitle = ""
             FileNameLbl.Text = ""
@@ -130,10 +124,9 @@ Escape:
         ' Each blank line is one space plus TabWidth + 3 more, then vbCrLf, so it is TabWidth + 6
         ' characters long. For example, width 100 gives 104 spaces plus CR and LF, 106 characters.
         ' The divider removal steps through the text by exactly this length.
-        Dim Loopcnt As Integer = TabWidth + 3
         Dim Z As Integer
 
-        For Z = 1 To Loopcnt
+        For Z = 1 To TabWidth + 3
             SpaceString = SpaceString & " "
         Next
         SpaceString = SpaceString & vbCrLf
