@@ -10,7 +10,7 @@ Public Class Dialog18
     ''' <summary>
     ''' Runs on Shown, not Load, so the beep sounds once the form is visible.
     ''' </summary>
-    Private Sub Dialog18_Load(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub Dialog18_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Beep()
     End Sub
 End Class

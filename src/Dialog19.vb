@@ -12,7 +12,7 @@ Public Class Dialog19
     ''' <summary>
     ''' Shown fires once, after the form first appears, so the beep matches the prompt.
     ''' </summary>
-    Private Sub Dialog19_Load(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub Dialog19_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Beep()
     End Sub
 End Class

@@ -16,7 +16,7 @@ Public Class Dialog20
     ''' <summary>
     ''' Runs on Shown, so the beep sounds once the prompt is visible.
     ''' </summary>
-    Private Sub Dialog20_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Dialog20_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Beep()
     End Sub
 

@@ -16,7 +16,7 @@ Public Class Dialog21
     ''' <summary>
     ''' Handles Shown rather than Load, so the beep follows display.
     ''' </summary>
-    Private Sub Dialog21_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Dialog21_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Beep()
     End Sub
 

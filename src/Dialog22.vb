@@ -16,7 +16,7 @@ Public Class Dialog22
     ''' <summary>
     ''' Runs on Shown, so the beep sounds after the form appears.
     ''' </summary>
-    Private Sub Dialog22_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Dialog22_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Beep()
     End Sub
 

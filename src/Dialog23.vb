@@ -16,7 +16,7 @@ Public Class Dialog23
     ''' <summary>
     ''' Handles Shown rather than Load, so the beep comes after display.
     ''' </summary>
-    Private Sub Dialog23_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub Dialog23_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Beep()
     End Sub
 
