@@ -652,7 +652,7 @@ ErrorHandler:
                 fCount = sLen
             End If
         End If
-        Dim stopYes As Integer = TabTextBox.SelectionStart
+        Dim ShowPos As Integer = TabTextBox.SelectionStart
         Dim iCount2 As Integer
         ' The first pass only checks every string. No text is changed unless all of them pass.
         For iCount2 = 1 To fCount
@@ -665,7 +665,7 @@ ErrorHandler:
                 TabTextBox.SelectionStart = stpos + TabWidth + 6
             End If
         Next
-        TabTextBox.SelectionStart = stopYes
+        TabTextBox.SelectionStart = ShowPos
         If fCheck = 1 Then
             Dim iCount3 As Integer
             For iCount3 = 1 To fCount
@@ -678,7 +678,7 @@ ErrorHandler:
             Dialog20.ShowDialog()
         End If
         TabTextBox.DeselectAll()
-        TabTextBox.SelectionStart = stopYes
+        TabTextBox.SelectionStart = ShowPos
         Exit Sub
 ErrorHandler:
         MsgBox("error in AddRepeatStartToolStripMenuItem_Click", MsgBoxStyle.Critical)
