@@ -471,58 +471,58 @@ Err_SavePos:
     ''' </summary>
     Private Sub SaveFile()
         On Error GoTo Err_SaveFile
-        Dim TotalLines As Integer = 0
-        Dim DoneLines As Integer = 0
-        Dim SharpFlats As Single = 0
-        Dim MarkLength As Integer = 0
+        Dim TotalChars As Integer = 0
+        Dim CharsAfter As Integer = 0
+        Dim HeaderPos As Single = 0
+        Dim HeaderLength As Integer = 0
         Dim MusicKey As String = ""
         Dim TabStart As String = ""
         Dim TabEnd As String = ""
         Dim CompleteFile As String = ""
-        Dim TheTitle As String = ""
+        Dim Header As String = ""
         Dim TargetFileName As String = ""
         CompleteFile = TabTextBox.Text
         TabTextBoxSave.Text = CompleteFile
-        ' Setting SelectionStart past the end of the text places it at the end. So SharpFlats is
+        ' Setting SelectionStart past the end of the text places it at the end. So HeaderPos is
         ' TabWidth + 6, or the text length if the text is shorter. The header goes in at that
         ' point; with a short tab it is appended and TabEnd is empty.
         TabTextBoxSave.SelectionStart = TabWidth + 6
-        SharpFlats = TabTextBoxSave.SelectionStart
+        HeaderPos = TabTextBoxSave.SelectionStart
         TabTextBoxSave.DeselectAll()
-        TheTitle = StringNumTextBox.Text
-        If TheTitle = "CS" Then
+        Header = StringNumTextBox.Text
+        If Header = "CS" Then
             MusicKey = CustomTextBox5.Text
             MusicKey += CustomSharpFlat5.Text
             MusicKey += ":"
         End If
-        TheTitle = TheTitle + " " + VerTextBox.Text
+        Header = Header + " " + VerTextBox.Text
         If MusicKey <> "" Then
-            TheTitle = TheTitle + " " + MusicKey
+            Header = Header + " " + MusicKey
             ' For custom tunings the header reads "CS <version> <note><sharp/flat>: <top>
             ' <between>:". Other instruments leave out the key part.
-            TheTitle = TheTitle + " " & (Blank_Lines_At_Top) & " " + Blank_Lines_Between_Staffs & ":"
-            MarkLength = Len(TheTitle)
+            Header = Header + " " & (Blank_Lines_At_Top) & " " + Blank_Lines_Between_Staffs & ":"
+            HeaderLength = Len(Header)
         Else
-            TheTitle = TheTitle + " " + Blank_Lines_At_Top + " " + Blank_Lines_Between_Staffs & ":"
-            MarkLength = Len(TheTitle)
+            Header = Header + " " + Blank_Lines_At_Top + " " + Blank_Lines_Between_Staffs & ":"
+            HeaderLength = Len(Header)
         End If
 
         SpaceString = " "
         ' Pads the header with spaces to TabWidth + 4 characters before the line break. With
         ' TabWidth 60 and an 11-character header, 1 + (63 - 11) = 53 spaces give 64 characters. A
         ' header longer than TabWidth + 3 gets a single space.
-        For S As Integer = 1 To (TabWidth + 3) - MarkLength
+        For S As Integer = 1 To (TabWidth + 3) - HeaderLength
             SpaceString += " "
         Next S
         SpaceString = SpaceString + vbCrLf
-        TheTitle = TheTitle + SpaceString
-        TotalLines = Len(CompleteFile)
-        ' DoneLines counts the characters after the insertion point, so TabStart + header + TabEnd
+        Header = Header + SpaceString
+        TotalChars = Len(CompleteFile)
+        ' CharsAfter counts the characters after the insertion point, so TabStart + header + TabEnd
         ' holds the whole text with the header inserted.
-        DoneLines = TotalLines - SharpFlats
-        TabEnd = Microsoft.VisualBasic.Right(CompleteFile, DoneLines)
-        TabStart = Microsoft.VisualBasic.Left(CompleteFile, SharpFlats)
-        TabStart = TabStart + TheTitle
+        CharsAfter = TotalChars - HeaderPos
+        TabEnd = Microsoft.VisualBasic.Right(CompleteFile, CharsAfter)
+        TabStart = Microsoft.VisualBasic.Left(CompleteFile, HeaderPos)
+        TabStart = TabStart + Header
         TabStart = TabStart + TabEnd
         TabTextBoxSave.Text = TabStart
         ' With no FileTitle the user must pick a file; cancelling writes nothing and leaves
@@ -555,15 +555,15 @@ Err_SaveFile:
     ''' </summary>
     Private Sub SaveFileAs()
         On Error GoTo Err_SaveFileAs
-        Dim TotalLines As Integer = 0
-        Dim DoneLines As Integer = 0
-        Dim SharpFlats As Single = 0
-        Dim MarkLength As Integer = 0
+        Dim TotalChars As Integer = 0
+        Dim CharsAfter As Integer = 0
+        Dim HeaderPos As Single = 0
+        Dim HeaderLength As Integer = 0
         Dim MusicKey As String = ""
         Dim TabStart As String = ""
         Dim TabEnd As String = ""
         Dim CompleteFile As String = ""
-        Dim TheTitle As String = ""
+        Dim Header As String = ""
         Dim TargetFileName As String = ""
         SaveFileDialog1.Filter = "Tablature File (*.twf)|*.twf|Text File (*.txt)|*.txt"
         ' Offers the current title as the default name.
@@ -574,34 +574,34 @@ Err_SaveFile:
             CompleteFile = TabTextBox.Text
             TabTextBoxSave.Text = CompleteFile
             TabTextBoxSave.SelectionStart = TabWidth + 6
-            SharpFlats = TabTextBoxSave.SelectionStart
+            HeaderPos = TabTextBoxSave.SelectionStart
             TabTextBoxSave.DeselectAll()
-            TheTitle = StringNumTextBox.Text
-            If TheTitle = "CS" Then
+            Header = StringNumTextBox.Text
+            If Header = "CS" Then
                 MusicKey = CustomTextBox5.Text
                 MusicKey += CustomSharpFlat5.Text
                 MusicKey += ":"
             End If
-            TheTitle = TheTitle + " " + VerTextBox.Text
+            Header = Header + " " + VerTextBox.Text
             If MusicKey <> "" Then
-                TheTitle = TheTitle + " " + MusicKey
-                TheTitle = TheTitle + " " & (Blank_Lines_At_Top) & " " & (Blank_Lines_Between_Staffs) & ":"
-                MarkLength = Len(TheTitle)
+                Header = Header + " " + MusicKey
+                Header = Header + " " & (Blank_Lines_At_Top) & " " & (Blank_Lines_Between_Staffs) & ":"
+                HeaderLength = Len(Header)
             Else
-                TheTitle = TheTitle + " " + (Blank_Lines_At_Top) + " " + Blank_Lines_Between_Staffs & ":"
-                MarkLength = Len(TheTitle)
+                Header = Header + " " + (Blank_Lines_At_Top) + " " + Blank_Lines_Between_Staffs & ":"
+                HeaderLength = Len(Header)
             End If
             SpaceString = " "
-            For S As Integer = 1 To (TabWidth + 3) - MarkLength
+            For S As Integer = 1 To (TabWidth + 3) - HeaderLength
                 SpaceString += " "
             Next S
             SpaceString = SpaceString + vbCrLf
-            TheTitle = TheTitle + SpaceString
-            TotalLines = Len(CompleteFile)
-            DoneLines = TotalLines - SharpFlats
-            TabEnd = Microsoft.VisualBasic.Right(CompleteFile, DoneLines)
-            TabStart = Microsoft.VisualBasic.Left(CompleteFile, SharpFlats)
-            TabStart = TabStart + TheTitle
+            Header = Header + SpaceString
+            TotalChars = Len(CompleteFile)
+            CharsAfter = TotalChars - HeaderPos
+            TabEnd = Microsoft.VisualBasic.Right(CompleteFile, CharsAfter)
+            TabStart = Microsoft.VisualBasic.Left(CompleteFile, HeaderPos)
+            TabStart = TabStart + Header
             TabStart = TabStart + TabEnd
             TabTextBoxSave.Text = TabStart
             Dim Writer As New IO.StreamWriter(TargetFileName, False)
@@ -643,14 +643,14 @@ Err_SelAll:
     End Sub
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        On Error GoTo Err_Paste
+        On Error GoTo Err_Copy
         ' Cleared first so the clipboard holds only what this copy puts there.
         Clipboard.Clear()
         TabTextBox.Copy()
         TabTextBox.DeselectAll()
 
         Exit Sub
-Err_Paste:
+Err_Copy:
         MsgBox("error in CopyToolStripMenuItem_Click", MsgBoxStyle.Critical)
     End Sub
 
