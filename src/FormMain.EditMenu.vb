@@ -376,19 +376,19 @@ ErrorHandler:
 		Dim TabLength As Integer
 		Dim Selected As String
 		Dim CarPos As Integer
-		Dim BlankLine As String = ""
+		Dim LineCount As String = ""
 		Dim CarPosition As Single
 		Dim RestBegin As String = ""
 		Dim Rest As String = ""
-		Dim NewPos As String = ""
-		Dim Pause As Integer = 0
+		Dim RestOfText As String = ""
+		Dim LineStart As Integer = 0
 		Dim PausePosition As Integer = 0
 
 		'display dialog4 that asks for the number of extra lines to insert
 		CarPos = TabTextBox.SelectionStart
 		If Dialog4.ShowDialog() = Windows.Forms.DialogResult.OK Then
-			BlankLine = Dialog4.Dialog4TextBox.Text
-			If BlankLine = "" Then
+			LineCount = Dialog4.Dialog4TextBox.Text
+			If LineCount = "" Then
 				Dialog5.ShowDialog()
 				Exit Sub
 			End If
@@ -397,9 +397,9 @@ ErrorHandler:
 		End If
 
 		' A count of zero or less passes this test but adds no lines.
-		BoolTester = IsNumeric(BlankLine)
+		BoolTester = IsNumeric(LineCount)
 		If BoolTester = True Then
-			BlankLineTextBox.Text = BlankLine
+			BlankLineTextBox.Text = LineCount
 			TabTextBox.SelectionStart = CarPos
 			TabTextBox.SelectionLength = (TabWidth + 6)
 			Selected = TabTextBox.SelectedText
@@ -411,7 +411,7 @@ ErrorHandler:
 				' the CR at 18, so 25 - 18 = 7 and the line starts at 52.
 				TabLength = CInt(TabWidth + 5 - CarPosition)
 				CarPos = CarPos - TabLength
-				Pause = CarPos
+				LineStart = CarPos
 				PausePosition = CarPos
 				TabTextBox.SelectionStart = CarPos
 			Else
@@ -424,7 +424,7 @@ ErrorHandler:
 				' TabWidth + 4 spaces plus CR LF makes TabWidth + 6 characters, for example 26
 				' when TabWidth is 20, so later column steps stay aligned.
 				SpaceString = SpaceString & vbCrLf
-				For TabLength = 1 To BlankLine
+				For TabLength = 1 To LineCount
 					TabTextBox.AppendText(SpaceString)
 				Next
 				Exit Sub
@@ -440,12 +440,12 @@ ErrorHandler:
 			If PipePos = 0 And DashPos = 0 Then
 				RestBegin = TabTextBox.Text
 				'insert new lines
-				If Pause <> 0 Then
+				If LineStart <> 0 Then
 					' The text is split at the start of the line, the blank lines go between the
 					' two parts, and the caret returns to the same line start.
-					Rest = LSet(RestBegin, Pause)
+					Rest = LSet(RestBegin, LineStart)
 					TabTextBox.Text = Rest
-					NewPos = Mid(RestBegin, Pause + 1)
+					RestOfText = Mid(RestBegin, LineStart + 1)
 				Else
 					TabTextBox.Text = ""
 				End If
@@ -454,11 +454,11 @@ ErrorHandler:
 					SpaceString = SpaceString & " "
 				Next
 				SpaceString = SpaceString & vbCrLf
-				For TabLength = 1 To BlankLine
+				For TabLength = 1 To LineCount
 					TabTextBox.AppendText(SpaceString)
 				Next
-				If Pause <> 0 Then
-					TabTextBox.AppendText(NewPos)
+				If LineStart <> 0 Then
+					TabTextBox.AppendText(RestOfText)
 				Else
 					TabTextBox.AppendText(RestBegin)
 				End If
